@@ -248,6 +248,9 @@ Public Class MainForm
             encrypting = True
             DisableControls()
             AddHandler CryptoClass.ProgressChanged, AddressOf ProgressChanged
+            If destFile.Equals(file) Then
+                destFile = destFile & ".enctmp"
+            End If
             Dim encrypted As Boolean
             If EncLvlCb.SelectedIndex = 0 Then
                 If AlgCb.SelectedIndex = 0 Then
@@ -282,6 +285,9 @@ Public Class MainForm
             End If
             If encrypted Then
                 IO.File.Delete(file)
+                If destFile.Equals(file & ".enctmp") Then
+                    IO.File.Move(destFile, destFile.Remove((destFile.Length - 7), 7))
+                End If
                 MessageBox.Show("Encryption successfully finished!", "EasyCrypt", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 EnableControls()
                 ResetFormCompletely()
@@ -349,6 +355,7 @@ Public Class MainForm
                 ActionBtn.Text = "Decrypt!"
             End If
         End If
+        RemoveHandler CryptoClass.ProgressChanged, AddressOf ProgressChanged
 
     End Sub
 

@@ -1,4 +1,5 @@
 Imports System.Reflection
+Imports System.Security.Cryptography
 Imports System.Threading
 
 <Apartment(ApartmentState.STA)>
@@ -32,5 +33,30 @@ Public Class FormTests
         Assert.IsNotNull(shown)
         Assert.AreEqual("Version 2.01, 22.02.2018", shown.Controls("VersionLbl").Text)
         Assert.IsFalse(shown.Visible)
+    End Sub
+    <Test, Timeout(30000)>
+    Public Sub EncryptingAFileOntoItselfLeavesItEncrypted()
+        Dim file As String = IO.Path.GetTempFileName()
+        IO.File.WriteAllText(file, "plain text")
+        Using form As New MainForm(), timer As New Windows.Forms.Timer With {.Interval = 200}
+            form.Show()
+            GetType(MainForm).GetField("file", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(form, file)
+            GetType(MainForm).GetField("destFile", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(form, file)
+            form.Controls("FileTb").Text = file
+            form.Controls("DestFileTb").Text = file
+            form.Controls("PwdTb").Text = "secret"
+            form.Controls("ConfirmPwdTb").Text = "secret"
+            AddHandler timer.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot form).ToList().ForEach(Sub(f) f.Close())
+            timer.Start()
+            CType(form.Controls("ActionBtn"), Button).PerformClick()
+            While Not form.Enabled
+                Application.DoEvents()
+                Thread.Sleep(10)
+            End While
+        End Using
+        Assert.IsTrue(CryptoClass.DecryptFile(file, file & ".out", "secret", New AesManaged, 256, 32, 8192).Result)
+        Assert.AreEqual("plain text", IO.File.ReadAllText(file & ".out"))
+        IO.File.Delete(file)
+        IO.File.Delete(file & ".out")
     End Sub
 End Class
