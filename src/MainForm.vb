@@ -286,7 +286,7 @@ Public Class MainForm
             If encrypted Then
                 IO.File.Delete(file)
                 If destFile.Equals(file & ".enctmp") Then
-                    IO.File.Move(destFile, destFile.Remove((destFile.Length - 7), 7))
+                    IO.File.Move(destFile, file)
                 End If
                 MessageBox.Show("Encryption successfully finished!", "EasyCrypt", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 EnableControls()

@@ -34,6 +34,7 @@ Public Class FormTests
         Assert.AreEqual("Version 2.01, 22.02.2018", shown.Controls("VersionLbl").Text)
         Assert.IsFalse(shown.Visible)
     End Sub
+
     <Test, Timeout(30000)>
     Public Sub EncryptingAFileOntoItselfLeavesItEncrypted()
         Dim file As String = IO.Path.GetTempFileName()
