@@ -34,9 +34,9 @@ Public Class MainForm
     Private Sub MainForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         CheckForIllegalCrossThreadCalls = False
 
-        Dim SysménuHandle As IntPtr = GetSystemMenu(Handle, False)
-        InsertMenu(SysménuHandle, 5, MF_BYPOSITION, _About, "About EasyCrypt")
-        InsertMenu(SysménuHandle, 6, MF_BYPOSITION, Contact, "Contact the developer")
+        Dim sysMenuHandle As IntPtr = GetSystemMenu(Handle, False)
+        InsertMenu(sysMenuHandle, 5, MF_BYPOSITION, _About, "About EasyCrypt")
+        InsertMenu(sysMenuHandle, 6, MF_BYPOSITION, Contact, "Contact the developer")
 
         AlgCb.SelectedIndex = 0
         EncLvlCb.SelectedIndex = 1
@@ -190,11 +190,11 @@ Public Class MainForm
         End If
     End Sub
 
-    Private Sub ProgressChanged(int As Integer)
+    Private Sub ProgressChanged(percent As Integer)
         If encrypting Then
-            ActionBtn.Text = "Encrypting... " & int.ToString & "%"
+            ActionBtn.Text = "Encrypting... " & percent.ToString & "%"
         Else
-            ActionBtn.Text = "Decrypting... " & int.ToString & "%"
+            ActionBtn.Text = "Decrypting... " & percent.ToString & "%"
         End If
     End Sub
 
