@@ -42,7 +42,7 @@ Public Class MainForm
         EncLvlCb.SelectedIndex = 1
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ChooseFileBtn.Click
+    Private Sub ChooseFileBtn_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ChooseFileBtn.Click
 
         Dim ofd As New OpenFileDialog With {
                 .Title = "Select a file ...",
@@ -71,7 +71,7 @@ Public Class MainForm
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ChooseDestFileBtn.Click
+    Private Sub ChooseDestFileBtn_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ChooseDestFileBtn.Click
         Dim filter As String
         If DecryptRb.Checked Then
             filter = "All Files (*.*)|*.*"
@@ -93,7 +93,7 @@ Public Class MainForm
         End Using
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ActionBtn.Click
+    Private Sub ActionBtn_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ActionBtn.Click
 
         If String.IsNullOrEmpty(FileTb.Text) Or String.IsNullOrEmpty(DestFileTb.Text) Then
             MessageBox.Show("Please choose an source and/or destination file!", "Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -115,34 +115,34 @@ Public Class MainForm
 
     End Sub
 
-    Private Sub TextBox1_MouseHover(sender As Object, e As EventArgs) Handles FileTb.MouseHover
+    Private Sub FileTb_MouseHover(sender As Object, e As EventArgs) Handles FileTb.MouseHover
         Dim tipLocation As Point = Me.PointToClient(MousePosition)
         tipLocation.Y += 2
         ToolTip1.Show(file, Me, tipLocation, 5500)
     End Sub
 
-    Private Sub TextBox1_MouseLeave(sender As Object, e As EventArgs) Handles FileTb.MouseLeave
+    Private Sub FileTb_MouseLeave(sender As Object, e As EventArgs) Handles FileTb.MouseLeave
         ToolTip1.Hide(Me)
     End Sub
 
-    Private Sub TextBox2_MouseHover(sender As Object, e As EventArgs) Handles DestFileTb.MouseHover
+    Private Sub DestFileTb_MouseHover(sender As Object, e As EventArgs) Handles DestFileTb.MouseHover
         Dim tipLocation As Point = Me.PointToClient(MousePosition)
         tipLocation.Y += 2
         ToolTip1.Show(destFile, Me, tipLocation, 5500)
     End Sub
 
-    Private Sub TextBox2_MouseLeave(sender As Object, e As EventArgs) Handles DestFileTb.MouseLeave
+    Private Sub DestFileTb_MouseLeave(sender As Object, e As EventArgs) Handles DestFileTb.MouseLeave
         ToolTip1.Hide(Me)
     End Sub
 
-    Private Sub RadioButton1_CheckedChanged(sender As Object, e As EventArgs) Handles EncryptRb.CheckedChanged
+    Private Sub EncryptRb_CheckedChanged(sender As Object, e As EventArgs) Handles EncryptRb.CheckedChanged
         If EncryptRb.Checked Then
             ResetFormPartly()
             ActionBtn.Text = "Encrypt!"
         End If
     End Sub
 
-    Private Sub RadioButton2_CheckedChanged(sender As Object, e As EventArgs) Handles DecryptRb.CheckedChanged
+    Private Sub DecryptRb_CheckedChanged(sender As Object, e As EventArgs) Handles DecryptRb.CheckedChanged
         If DecryptRb.Checked Then
             ResetFormPartly()
             ActionBtn.Text = "Decrypt!"
@@ -174,7 +174,7 @@ Public Class MainForm
         End If
     End Sub
 
-    Private Sub CheckBox2_CheckedChanged(sender As Object, e As EventArgs) Handles PwdCb.CheckedChanged
+    Private Sub PwdCb_CheckedChanged(sender As Object, e As EventArgs) Handles PwdCb.CheckedChanged
         If PwdCb.Checked Then
             PwdTb.UseSystemPasswordChar = False
         Else
@@ -182,7 +182,7 @@ Public Class MainForm
         End If
     End Sub
 
-    Private Sub CheckBox3_CheckedChanged(sender As Object, e As EventArgs) Handles ConfirmPwdCb.CheckedChanged
+    Private Sub ConfirmPwdCb_CheckedChanged(sender As Object, e As EventArgs) Handles ConfirmPwdCb.CheckedChanged
         If ConfirmPwdCb.Checked Then
             ConfirmPwdTb.UseSystemPasswordChar = False
         Else
