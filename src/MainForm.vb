@@ -23,11 +23,11 @@ Public Class MainForm
         MyBase.WndProc(msg)
     End Sub
 
-    <System.Runtime.InteropServices.DllImport("user32.dll")>
+    <DllImport("user32.dll")>
     Private Shared Function GetSystemMenu(ByVal hWnd As IntPtr, ByVal bRevert As Boolean) As IntPtr
     End Function
 
-    <System.Runtime.InteropServices.DllImport("user32.dll")>
+    <DllImport("user32.dll")>
     Private Shared Function InsertMenu(ByVal hMenu As IntPtr, ByVal wPosition As Integer, ByVal wFlags As Integer, ByVal wIDNewItem As Integer, ByVal lpNewItem As String) As Boolean
     End Function
 
